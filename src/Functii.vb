@@ -25,7 +25,7 @@ Public Class Functii
     Public Shared Sub GetClassName(hWnd As IntPtr, lpClassName As StringBuilder, nMaxCount As Integer)
     End Sub
 
-    <DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)> _
+    <DllImport("user32.dll", CharSet:=CharSet.Unicode, SetLastError:=True)> _
     Public Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As UInt32, ByVal wParam As IntPtr, ByVal lParam As String) As IntPtr
     End Function
 
