@@ -98,6 +98,7 @@ Partial Class iDALNONEX
         Me.iIn.GridLines = True
         Me.iIn.Location = New System.Drawing.Point(0, 1)
         Me.iIn.Name = "iIn"
+        Me.iIn.SmallImageList = Me.ImageList1
         Me.iIn.Size = New System.Drawing.Size(228, 292)
         Me.iIn.TabIndex = 53
         Me.iIn.UseCompatibleStateImageBehavior = False
@@ -336,6 +337,7 @@ Partial Class iDALNONEX
         Me.iOut.Location = New System.Drawing.Point(264, 1)
         Me.iOut.MultiSelect = False
         Me.iOut.Name = "iOut"
+        Me.iOut.SmallImageList = Me.ImageList1
         Me.iOut.Size = New System.Drawing.Size(228, 292)
         Me.iOut.TabIndex = 54
         Me.iOut.UseCompatibleStateImageBehavior = False
