@@ -47,24 +47,15 @@ Public Class DialogTests
         Assert.Empty(Messages)
     End Sub
 
-    <Fact>
-    Sub OkAppliesThenClosesTheDialogAndTheForm()
+    <Theory>
+    <InlineData("BtnOK", "Frame.1 Block.1")>
+    <InlineData("BtnCancel", "Block.1 Bolt.1")>
+    Sub OkAppliesAndCancelDoesNotThenBothCloseTheDialogAndTheForm(Button As String, Expected As String)
         Dim Form = Start()
         Dim Products = Form.AssProd.Product.Products
         MoveRight(Form, "Frame.1")
-        Form.BtnOK.PerformClick()
-        Assert.StartsWith("Frame.1 Block.1", Order(Products))
-        Assert.False(DialogOpen)
-        Assert.True(Form.IsDisposed)
-    End Sub
-
-    <Fact>
-    Sub CancelLeavesCatiaAsItWasAndClosesTheDialogAndTheForm()
-        Dim Form = Start()
-        Dim Products = Form.AssProd.Product.Products
-        MoveRight(Form, "Frame.1")
-        Form.BtnCancel.PerformClick()
-        Assert.StartsWith("Block.1 Bolt.1", Order(Products))
+        DirectCast(Form.Controls(Button), Button).PerformClick()
+        Assert.StartsWith(Expected, Order(Products))
         Assert.False(DialogOpen)
         Assert.True(Form.IsDisposed)
     End Sub
