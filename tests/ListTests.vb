@@ -37,17 +37,20 @@ Public Class ListTests
     End Sub
 
     <Theory>
-    <InlineData("A", "Bolt.1 Bolt.2 Bolt.3")>
-    <InlineData("D", "Bolt.3 Bolt.2 Bolt.1")>
-    <InlineData("N", "Bolt.1 Bolt.2 Bolt.3")>
-    Sub AllInstancesMovesTheGroupInTheOrderAsked(Order As String, Moved As String)
+    <InlineData("A", "", "Bolt.1 Bolt.2 Bolt.3")>
+    <InlineData("D", "", "Bolt.3 Bolt.2 Bolt.1")>
+    <InlineData("N", "", "Bolt.1 Bolt.2 Bolt.3")>
+    <InlineData("D", "Bolt.1", "Bolt.1 Bolt.3 Bolt.2")>
+    Sub AllInstancesMovesTheGroupInTheOrderAsked(Order As String, AlreadyRight As String, Moved As String)
         Dim Form = Start()
+        If AlreadyRight <> "" Then SelectRows(Form.iIn, AlreadyRight) : Form.OneRight.PerformClick()
         Form.AllI.Checked = True
         Assert.False(Form.iIn.MultiSelect)
         Form.CbSort.Text = Order
         SelectRows(Form.iIn, "Bolt.2")
         Form.OneRight.PerformClick()
         Assert.Equal(Moved, Names(Form.iOut))
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>
