@@ -13,7 +13,7 @@ Namespace INFITF
         ' The child windows in the order EnumChildWindows gives them; child i has handle Handle + 1 + i.
         Private Shared ReadOnly Controls As String() = {"ListProd", "Move Up", "Move Down", "Free Move", "OK", "Apply", "Cancel"}
         Private Const WM_CLOSE = &H10, WM_GETTEXT = &HD, BM_CLICK = &HF5
-        Private Const LB_GETCOUNT = &H18B, LB_GETTEXT = &H189, LB_GETTEXTLEN = &H18A, LB_SETCURSEL = &H186, LB_FINDSTRING = &H18F
+        Private Const LB_GETCOUNT = &H18B, LB_GETTEXT = &H189, LB_GETTEXTLEN = &H18A, LB_SETCURSEL = &H186, LB_FINDSTRINGEXACT = &H1A2
 
         Private Delegate Function FindProc(Caption As String) As IntPtr
         Private Delegate Function ChildProc(Parent As IntPtr, Index As Integer) As IntPtr
@@ -70,9 +70,9 @@ Namespace INFITF
                         Return .Rows(wParam.ToInt32).Name.Length
                     Case LB_GETTEXT
                         Return Copy(.Rows(wParam.ToInt32).Name, lParam, Integer.MaxValue)
-                    Case LB_FINDSTRING
+                    Case LB_FINDSTRINGEXACT
                         Dim Text = Marshal.PtrToStringUni(lParam)
-                        Return .Rows.FindIndex(Function(P) P.Name.StartsWith(Text, StringComparison.OrdinalIgnoreCase))
+                        Return .Rows.FindIndex(Function(P) P.Name.Equals(Text, StringComparison.OrdinalIgnoreCase))
                     Case LB_SETCURSEL
                         .Selected = wParam.ToInt32
                         Return .Selected

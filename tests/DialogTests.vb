@@ -37,12 +37,15 @@ Public Class DialogTests
         Assert.Contains("instances with the same name", Messages.First)
     End Sub
 
-    <Fact>
-    Sub ApplyGivesCatiaTheRightListsOrder()
-        Dim Form = Start()
-        MoveRight(Form, "Piston.3", "Bolt.2", "Cover.1")
+    ' The second case has an instance whose name begins with the name of one after it.
+    <Theory>
+    <InlineData("", "Piston.3 Bolt.2 Cover.1", "Piston.3 Bolt.2 Cover.1 Block.1 Bolt.1 Piston.1 Crank.1 Piston.2 Bolt.3 Frame.1")>
+    <InlineData("Asm.CATProduct|Bolt.10|Bolt.1", "Bolt.1", "Bolt.1 Bolt.10")>
+    Sub ApplyGivesCatiaTheRightListsOrder(Document As String, Moved As String, Expected As String)
+        Dim Form = Start(Document.Replace("|", vbLf))
+        MoveRight(Form, Moved.Split(" "c))
         Form.BtnApply.PerformClick()
-        Assert.Equal("Piston.3 Bolt.2 Cover.1 Block.1 Bolt.1 Piston.1 Crank.1 Piston.2 Bolt.3 Frame.1", Order(Form.AssProd.Product.Products))
+        Assert.Equal(Expected, Order(Form.AssProd.Product.Products))
         Assert.StartsWith("Task ended in", Form.SpeedLabel.Text)
         Assert.Empty(Messages)
     End Sub
