@@ -40,7 +40,7 @@ Public Class Functii
     ''' Packs two 16-bit words into one value: MakeLong(5, 2) gives 5 + 2 * 65536 = 131077.
     ''' </summary>
     Public Shared Function MakeLong(wLow As Long, wHigh As Long) As Long
-        Return LoWord(wLow) Or (65536 * LoWord(wHigh))
+        Return LoWord(wLow) Or (65536& * LoWord(wHigh))
 
     End Function
     ''' <summary>

@@ -64,6 +64,11 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Sub MakeLongPacksAHighWordWithItsTopBitSet()
+        Assert.Equal(&H80000005L, Functii.MakeLong(5, &H8000))
+    End Sub
+
+    <Fact>
     Sub ClosingTheFormClosesTheDialog()
         Dim Form = Start()
         Form.Close()
