@@ -34,7 +34,7 @@ Module Extension
                 Return True
             Else
                 For Each subitem In item.SubItems
-                    If subitem.ToString().ToUpper() = Value1.ToUpper Then
+                    If subitem.Text.ToUpper() = Value1.ToUpper Then
                         Return True
                     End If
                 Next

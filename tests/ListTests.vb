@@ -145,6 +145,14 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Sub ContainsItemWithValueFindsTextInALaterColumn()
+        Dim List As New ListView
+        List.Items.Add("1").SubItems.Add("Bolt.2")
+        Assert.True(List.ContainsItemWithValue("bolt.2"))
+        Assert.False(List.ContainsItemWithValue("Bolt.3"))
+    End Sub
+
+    <Fact>
     Sub SavedOrderLoadsBack()
         Dim Form = Start()
         SelectRows(Form.iIn, "Piston.3")
