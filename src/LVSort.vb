@@ -40,7 +40,7 @@ Class LVSort
         ' comparison.
         If SortOrder = SortOrder.Ascending Then
             If IsNumeric(String_x) And IsNumeric(String_y) Then
-                Return Val(String_x).CompareTo(Val(String_y))
+                Return CDbl(String_x).CompareTo(CDbl(String_y))
             ElseIf IsDate(String_x) And IsDate(String_y) Then
                 Return Date.Parse(String_x).CompareTo(Date.Parse(String_y))
             Else
@@ -49,7 +49,7 @@ Class LVSort
         Else
             ' Descending swaps the operands instead of negating the result.
             If IsNumeric(String_x) And IsNumeric(String_y) Then
-                Return Val(String_y).CompareTo(Val(String_x))
+                Return CDbl(String_y).CompareTo(CDbl(String_x))
             ElseIf IsDate(String_x) And IsDate(String_y) Then
                 Return Date.Parse(String_y).CompareTo(Date.Parse(String_x))
             Else
