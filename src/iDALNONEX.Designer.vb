@@ -38,7 +38,7 @@ Partial Class iDALNONEX
         Me.sInstance = New System.Windows.Forms.ToolStripMenuItem
         Me.sNumber = New System.Windows.Forms.ToolStripMenuItem
         Me.NextItem = New System.Windows.Forms.ToolStripSplitButton
-        Me.SlaveLoad = New System.Windows.Forms.ToolStripDropDownButton
+        Me.SaveLoad = New System.Windows.Forms.ToolStripDropDownButton
         Me.Save = New System.Windows.Forms.ToolStripMenuItem
         Me.LoadTxt = New System.Windows.Forms.ToolStripMenuItem
         Me.SpeedLabel = New System.Windows.Forms.ToolStripStatusLabel
@@ -116,7 +116,7 @@ Partial Class iDALNONEX
         '
         'StatusStrip1
         '
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SearchLabel, Me.sString, Me.SearchMenu, Me.NextItem, Me.SlaveLoad, Me.SpeedLabel, Me.StatusLabel})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SearchLabel, Me.sString, Me.SearchMenu, Me.NextItem, Me.SaveLoad, Me.SpeedLabel, Me.StatusLabel})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 323)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Size = New System.Drawing.Size(496, 22)
@@ -182,16 +182,16 @@ Partial Class iDALNONEX
         Me.NextItem.Text = "ToolStripSplitButton1"
         Me.NextItem.ToolTipText = "Search next item"
         '
-        'SlaveLoad
+        'SaveLoad
         '
-        Me.SlaveLoad.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.SlaveLoad.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Save, Me.LoadTxt})
-        Me.SlaveLoad.Image = My.Resources.Resources.Apply
-        Me.SlaveLoad.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.SlaveLoad.Name = "SlaveLoad"
-        Me.SlaveLoad.Size = New System.Drawing.Size(29, 20)
-        Me.SlaveLoad.Text = "ToolStripDropDownButton1"
-        Me.SlaveLoad.ToolTipText = "Save/Load in/from txt file"
+        Me.SaveLoad.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SaveLoad.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Save, Me.LoadTxt})
+        Me.SaveLoad.Image = My.Resources.Resources.Apply
+        Me.SaveLoad.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.SaveLoad.Name = "SaveLoad"
+        Me.SaveLoad.Size = New System.Drawing.Size(29, 20)
+        Me.SaveLoad.Text = "ToolStripDropDownButton1"
+        Me.SaveLoad.ToolTipText = "Save/Load in/from txt file"
         '
         'Save
         '
@@ -404,7 +404,7 @@ Partial Class iDALNONEX
     Friend WithEvents NextItem As System.Windows.Forms.ToolStripSplitButton
     Friend WithEvents sInstance As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents sNumber As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SlaveLoad As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents SaveLoad As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents Save As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LoadTxt As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents sString As RalnoNia.TSTB
